@@ -48,6 +48,8 @@ Public Class Form1
     Private Sub UltraGrid1_InitializeRow(sender As Object, e As InitializeRowEventArgs) Handles UltraGrid1.InitializeRow
     End Sub
     Private Sub DeleteAssignment_Click(sender As Object, e As EventArgs)
+        ' The clicked card is obj, over the active row.
+        UltraGrid1.ActiveRow.Delete(False)
     End Sub
 
 End Class

@@ -19,6 +19,7 @@ Public Class Form2
     End Sub
 
     Private Sub UltraButton1_Click(sender As Object, e As EventArgs) Handles UltraButton1.Click
-
+        UserControl11.UserControl = New clsUserControl(dt.Rows(0).Item("AssignmentTitle"), dt.Rows(0).Item("Template"), "", "")
+        UserControl12.UserControl = New clsUserControl(dt.Rows(1).Item("AssignmentTitle"), dt.Rows(1).Item("Template"), "", "")
     End Sub
 End Class

@@ -38,6 +38,39 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    ' Where a card's icons stand in a 300 by 121 cell: the top row, the last three columns of 35 pixels.
+    Private Shared ReadOnly CopyIcon As New Point(211, 15)
+    Private Shared ReadOnly EditIcon As New Point(246, 15)
+    Private Shared ReadOnly DeleteIcon As New Point(281, 15)
+
+    Private Shared Function InRow(row As Integer, icon As Point) As Point
+        Return New Point(icon.X, (row - 1) * 121 + icon.Y)
+    End Function
+
+    <Fact>
+    Public Sub DeleteAndCopyIconsRemoveTheirCard()
+        Using form As New Form1
+            form.Show()
+            Dim grid = form.UltraGrid1
+            ClickAt(grid, InRow(2, DeleteIcon))
+            Assert.Equal({Card(1), Card(3), Card(4), Card(5)}, PaintedCards(form))
+            Assert.Equal(4, DirectCast(grid.DataSource, DataTable).Rows.Count)
+            Assert.Null(grid.ActiveRow)
+            Assert.Null(form.UltraControlContainerEditor1.EditingControl.Parent)
+
+            ClickAt(grid, InRow(1, CopyIcon))
+            Assert.Equal({Card(3), Card(4), Card(5)}, PaintedCards(form))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditIconSaysEdited()
+        Using form As New Form1
+            form.Show()
+            Assert.Equal("Edited", MessageShownBy(Sub() ClickAt(form.UltraGrid1, InRow(3, EditIcon))))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ClosingForm1EndsTheProgram()
         Dim main As Form = Nothing

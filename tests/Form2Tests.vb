@@ -12,4 +12,14 @@ Public Class Form2Tests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ButtonShowsOneRowACard()
+        Using form As New Form2
+            form.Show()
+            form.UltraButton1.PerformClick()
+            Assert.Equal("AssignmentTitle 1|Template 1||", CardText(form.UserControl11))
+            Assert.Equal("AssignmentTitle 2|Template 2||", CardText(form.UserControl12))
+        End Using
+    End Sub
+
 End Class

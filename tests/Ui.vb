@@ -37,13 +37,18 @@ Friend Module Ui
         Next
     End Sub
 
+    ''' <summary>A card's four texts, as it shows them, joined by "|".</summary>
+    Function CardText(card As UserControl1) As String
+        Return String.Join("|", card.Heading.Text, card.Name1.Text, card.Contact1.Text, card.Contact2.Text)
+    End Function
+
     ''' <summary>
-    ''' The cards the grid paints on the screen, top to bottom, each as its four texts joined by "|".
+    ''' The cards the grid paints on the screen, top to bottom, each as its CardText.
     ''' </summary>
     Function PaintedCards(form As Form1) As List(Of String)
         Dim card = DirectCast(form.UltraControlContainerEditor1.RenderingControl, UserControl1)
         Dim painted As New List(Of String)
-        Dim record As PaintEventHandler = Sub() painted.Add(String.Join("|", card.Heading.Text, card.Name1.Text, card.Contact1.Text, card.Contact2.Text))
+        Dim record As PaintEventHandler = Sub() painted.Add(CardText(card))
         AddHandler card.Heading.Paint, record
         Using bitmap As New Bitmap(form.UltraGrid1.Width, form.UltraGrid1.Height)
             form.UltraGrid1.DrawToBitmap(bitmap, New Rectangle(Point.Empty, bitmap.Size))

@@ -1,9 +1,5 @@
 Public Class UserControl1Tests
 
-    Private Shared Function Labels(card As UserControl1) As String
-        Return String.Join("|", card.Heading.Text, card.Name1.Text, card.Contact1.Text, card.Contact2.Text)
-    End Function
-
     <Fact>
     Public Sub CardAndObjectStayInStep()
         Using card As New UserControl1
@@ -11,19 +7,19 @@ Public Class UserControl1Tests
             Dim second As New clsUserControl("Heading 2", "Name 2", "Contact1_2", "Contact2_ 2")
 
             card.UserControl = first
-            Assert.Equal("Heading 1|Name 1|Contact1_1|Contact2_ 1", Labels(card))
+            Assert.Equal("Heading 1|Name 1|Contact1_1|Contact2_ 1", CardText(card))
             first.Contact2 = "changed"
-            Assert.Equal("Heading 1|Name 1|Contact1_1|changed", Labels(card))
+            Assert.Equal("Heading 1|Name 1|Contact1_1|changed", CardText(card))
 
             card.UserControl = second
             first.Heading = "unhooked"
-            Assert.Equal("Heading 2|Name 2|Contact1_2|Contact2_ 2", Labels(card))
+            Assert.Equal("Heading 2|Name 2|Contact1_2|Contact2_ 2", CardText(card))
 
             card.Name1.Text = "typed"
             Assert.Equal("typed", second.Name1)
 
             card.UserControl = Nothing
-            Assert.Equal("|||", Labels(card))
+            Assert.Equal("|||", CardText(card))
             card.Heading.Text = "nobody's"
             Assert.Equal("Heading 2", second.Heading)
         End Using
