@@ -2,7 +2,7 @@
 ''' The object a UserControl1 card binds to: its heading, name and two contacts.
 ''' </summary>
 Public Class clsUserControl
-    Implements INotifyPropertyChanged
+    Implements System.ComponentModel.INotifyPropertyChanged
 
 #Region "Global Declaration"
     Private _strHeading As String
@@ -12,7 +12,7 @@ Public Class clsUserControl
 #End Region
 
 #Region "Event"
-    Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
+    Public Event PropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
 #End Region
 
     Public Sub New(ByVal heading As String, ByVal name1 As String, ByVal contact1 As String, ByVal contact2 As String)
@@ -65,7 +65,7 @@ Public Class clsUserControl
     Private Sub SetValue(ByRef field As String, ByVal value As String, ByVal propertyName As String)
         If field = value Then Return
         field = value
-        RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs(propertyName))
+        RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(propertyName))
     End Sub
 #End Region
 End Class

@@ -131,10 +131,10 @@ Namespace Infragistics.Win.Misc
             End Sub
 
             Public Overrides Function Layout(container As Object, e As LayoutEventArgs) As Boolean
-                Dim area = DirectCast(container, Control).DisplayRectangle
-                Dim top = area.Top
-                For Each control As Control In DirectCast(container, Control).Controls.Cast(Of Control).Reverse()
-                    control.Location = New Point(area.Left, top)
+                Dim parent = DirectCast(container, Control)
+                Dim top = parent.DisplayRectangle.Top
+                For Each control In parent.Controls.Cast(Of Control).Reverse()
+                    control.Location = New Point(parent.DisplayRectangle.Left, top)
                     top += control.Height + _manager.VerticalGap
                 Next
                 Return False

@@ -46,7 +46,7 @@ Namespace Infragistics.Win.UltraWinGrid
     End Class
 
     Public Class UltraGridColumn
-        Public Sub New(key As String)
+        Friend Sub New(key As String)
             Me.Key = key
         End Sub
 
