@@ -4,6 +4,15 @@ Public Class Form1Tests
         Return $"Heading {i}|Name {i}|Contact1_{i}|Contact2_ {i}"
     End Function
 
+    ' Where a card's icons stand in a 300 by 121 cell: the top row, the last three columns of 35 pixels.
+    Private Shared ReadOnly CopyIcon As New Point(211, 15)
+    Private Shared ReadOnly EditIcon As New Point(246, 15)
+    Private Shared ReadOnly DeleteIcon As New Point(281, 15)
+
+    Private Shared Function InRow(row As Integer, point As Point) As Point
+        Return New Point(point.X, (row - 1) * 121 + point.Y)
+    End Function
+
     <Fact>
     Public Sub GridShowsEachRowAsItsOwnCardAndScrollsToTheLast()
         Using form As New Form1
@@ -25,27 +34,18 @@ Public Class Form1Tests
             form.Show()
             Dim grid = form.UltraGrid1
             Dim obj = DirectCast(form.UltraControlContainerEditor1.EditingControl, UserControl1)
-            ClickAt(grid, New Point(150, 121 + 60))
+            ClickAt(grid, InRow(2, New Point(150, 60)))
             Assert.Same(grid, obj.Parent)
             Assert.Equal(New Rectangle(0, 121, 300, 121), obj.Bounds)
             Assert.Equal("Heading 2", obj.Heading.Text)
             Assert.Same(obj.UserControl, grid.ActiveRow.ListObject("UserControl"))
 
-            ClickAt(grid, New Point(150, 242 + 60))
+            ClickAt(grid, InRow(3, New Point(150, 60)))
             Assert.Equal(New Rectangle(0, 242, 300, 121), obj.Bounds)
             Assert.Equal("Heading 3", obj.Heading.Text)
             Assert.Same(obj.UserControl, grid.ActiveRow.ListObject("UserControl"))
         End Using
     End Sub
-
-    ' Where a card's icons stand in a 300 by 121 cell: the top row, the last three columns of 35 pixels.
-    Private Shared ReadOnly CopyIcon As New Point(211, 15)
-    Private Shared ReadOnly EditIcon As New Point(246, 15)
-    Private Shared ReadOnly DeleteIcon As New Point(281, 15)
-
-    Private Shared Function InRow(row As Integer, icon As Point) As Point
-        Return New Point(icon.X, (row - 1) * 121 + icon.Y)
-    End Function
 
     <Fact>
     Public Sub DeleteAndCopyIconsRemoveTheirCard()
