@@ -26,7 +26,6 @@ Public Class Form1
     End Sub
 
     Private Sub UltraGrid1_InitializeLayout(sender As Object, e As InitializeLayoutEventArgs) Handles UltraGrid1.InitializeLayout
-        Dim DummyBand As UltraGridBand = e.Layout.Bands(0)
         Me.obj = New UserControl1
         AddHandler Me.obj.DeleteAssignment, AddressOf DeleteAssignment_Click
 
